@@ -265,7 +265,6 @@ Partial Public Class Products
         Try
             Call LoadDataSet()
             Call InitComboBoxes()
-            Call SetTextBoxes(-1)
         Catch oExcept As Exception
             MessageBox.Show(oExcept.Message)
         End Try
@@ -406,12 +405,11 @@ Partial Public Class Products
     End Sub
 
     ''' <summary>
-    ''' The Delete button starts disabled in the designer, so this handler only runs once something
-    ''' enables it.
+    ''' Removes the current product and sends its deletion to the service.
     ''' </summary>
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
-        If Me.BindingContext(objProductsDataSet, "SELECT * FROM [Products]").Count > 0 Then
-            Me.BindingContext(objProductsDataSet, "SELECT * FROM [Products]").RemoveAt(Me.BindingContext(objProductsDataSet, "SELECT * FROM [Products]").Position)
+        If Me.BindingContext(objProductsDataSet, "Products").Count > 0 Then
+            Me.BindingContext(objProductsDataSet, "Products").RemoveAt(Me.BindingContext(objProductsDataSet, "Products").Position)
             Call objProductsDataSet_PositionChanged()
 
             ' After RemoveAt, the removed row remains in the table in the Deleted state, so
@@ -465,7 +463,7 @@ Partial Public Class Products
                 "  <diffgr:after>" + ControlChars.CrLf + _
                 "  </diffgr:after>")
 
-                ResultStr = svc.UpdateWSData(northwindconnstr, strsql, TableName, sw.ToString)
+                ResultStr = svc.UpdateWSData(northwindconnstr, strsql, TableName, xmlstr)
 
                 ' Any non-empty reply from the service is shown to the user as it is.
                 If Not ResultStr = "" Then
