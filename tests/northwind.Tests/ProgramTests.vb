@@ -28,6 +28,7 @@ Public Class ProgramTests
                                    End Try
                                    menu.cmdExit.PerformClick()
                                End Sub
+        ' Mono's message box is a form of its own, which keeps its text in msgbox_text.
         AddHandler answer.Tick, Sub()
                                     For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
                                         messages.Add(box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
@@ -90,6 +91,7 @@ Public Class ProgramTests
                    End Sub)
         Assert.Empty(messages)
     End Sub
+
     <Fact>
     Public Sub NavigationMovesThroughTheProductsAndStopsAtTheEnds()
         RunProgram(Sub(menu)
