@@ -24,7 +24,6 @@ Namespace northwind
             table.Columns.Add("ReorderLevel", GetType(Short))
             table.Columns.Add("Discontinued", GetType(Boolean)).DefaultValue = False
             table.PrimaryKey = New DataColumn() {productID}
-            DataSetName = "ProductsDataSet"
             Tables.Add(table)
         End Sub
 
