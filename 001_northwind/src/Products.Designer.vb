@@ -325,9 +325,6 @@ Partial Public Class Products
         Me.UnitPrice_txt.Anchor = System.Windows.Forms.AnchorStyles.None
         Me.UnitPrice_txt.AutoSize = False
         Me.UnitPrice_txt.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(204, Byte), Integer))
-        ' Mono validates every box when the window closes, and "$18.00" as SetTextBoxes shows it
-        ' can't be parsed back, so the price box stays out of that and Close can close.
-        Me.UnitPrice_txt.CausesValidation = False
         Me.UnitPrice_txt.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.UnitPrice_txt.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.objProductsDataSet, "Products.UnitPrice"))
         Me.UnitPrice_txt.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

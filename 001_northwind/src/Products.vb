@@ -12,7 +12,23 @@ Partial Public Class Products
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
+        AddHandler UnitPrice_txt.DataBindings("Text").Parse, AddressOf UnitPrice_Parse
 
+    End Sub
+
+    ''' <summary>
+    ''' Reads a price as SetTextBoxes shows it: Val of the text without its dollar sign and group
+    ''' separators, so "$1,234.50" gives 1234.5.
+    ''' </summary>
+    Private Shared Function PriceValue(ByVal text As String) As Double
+        Return Val(text.Replace("$", "").Replace(",", ""))
+    End Function
+
+    ''' <summary>
+    ''' The price box's binding stores the shown price, such as "$18.00", back as a number.
+    ''' </summary>
+    Private Sub UnitPrice_Parse(ByVal sender As Object, ByVal e As ConvertEventArgs)
+        e.Value = CDec(PriceValue(CStr(e.Value)))
     End Sub
 
     ''' <summary>
@@ -222,10 +238,11 @@ Partial Public Class Products
     Private Sub SetTextBoxes(ByVal icurrent As Integer)
 
         Try
-            ' Val reads the leading number from the bound text, and the custom format adds a
-            ' literal dollar sign, group separators and two decimals. For example, "1234.5"
-            ' becomes "$1,234.50". The icurrent argument is not used.
-            UnitPrice_txt.Text = Val(UnitPrice_txt.Text).ToString("$#,##0.00")
+            ' PriceValue reads the number from the bound text or from a price already shown, and
+            ' the custom format adds a literal dollar sign, group separators and two decimals. For
+            ' example, "1234.5" and "$1,234.50" both become "$1,234.50". The icurrent argument is
+            ' not used.
+            UnitPrice_txt.Text = PriceValue(UnitPrice_txt.Text).ToString("$#,##0.00")
 
         Catch ex As Exception
 
@@ -423,8 +440,9 @@ Partial Public Class Products
     End Sub
 
     ''' <summary>
-    ''' A DiffGram records each row's current state and, for changed rows, its original state. After
-    ''' sending it, Get_Data reloads the whole table and moves back to the first record.
+    ''' A DiffGram records each row's current state and, for changed rows, its original state. A
+    ''' non-empty reply is shown, and then Get_Data reloads the whole table and moves back to the
+    ''' first record.
     ''' </summary>
     Private Sub UpdateDataSource(ByVal ChangedRows As Global.northwind.northwind.ProductsDataSet)
         Dim TableName As String = "Products"
@@ -436,6 +454,11 @@ Partial Public Class Products
             If (Not ChangedRows Is Nothing) Then
                 ChangedRows.WriteXml(sw, XmlWriteMode.DiffGram)
                 ResultStr = svc.UpdateWSData(northwindconnstr, strsql, TableName, sw.ToString)
+
+                If Not ResultStr = "" Then
+                    MessageBox.Show(ResultStr)
+                End If
+
                 Call Get_Data()
             End If
         Catch ex As Exception

@@ -121,12 +121,28 @@ Public Class ProgramTests
     Public Sub UpdateSavesTheTypedField()
         RunProgram(Sub(menu)
                        Dim window As Products = OpenProducts(menu)
-                       Click(window.btnNavNext)
-                       Type(window.ProductName_, "Chang Beer")
+                       Type(window.UnitPrice_txt, "19.5")
+                       Click(window.btnUpdate)
+                       Type(window.ProductName_, "Chai Tea")
                        Click(window.btnUpdate)
                    End Sub)
         Assert.Empty(messages)
-        Assert.Equal("Chang Beer", stub.Sql("SELECT ProductName FROM Products WHERE ProductID = 2"))
+        Assert.Equal("Chai Tea", stub.Sql("SELECT ProductName FROM Products WHERE ProductID = 1"))
+        Assert.Equal(19.5, CDbl(stub.Sql("SELECT UnitPrice FROM Products WHERE ProductID = 1")))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateKeepsThePriceAfterAMoveThatGoesNowhere()
+        RunProgram(Sub(menu)
+                       Dim window As Products = OpenProducts(menu)
+                       Click(window.btnNavLast)
+                       Click(window.btnNavNext)
+                       window.UnitPrice_txt.Focus()
+                       Type(window.ProductName_, "Boysenberry Spread")
+                       Click(window.btnUpdate)
+                   End Sub)
+        Assert.Equal("Boysenberry Spread", stub.Sql("SELECT ProductName FROM Products WHERE ProductID = 6"))
+        Assert.Equal(25.0, CDbl(stub.Sql("SELECT UnitPrice FROM Products WHERE ProductID = 6")))
     End Sub
 
     <Fact>
@@ -135,16 +151,32 @@ Public Class ProgramTests
                        Dim window As Products = OpenProducts(menu)
                        Click(window.btnAdd)
                        Type(window.ProductName_, "Tofu")
+                       Type(window.UnitPrice_txt, "23.25")
+                       Type(window.UnitsInStock_txt, "35")
                        Click(window.btnUpdate)
                        Click(window.btnNavLast)
                        Assert.Equal("7 of  7", window.lblNavLocation.Text)
                        Assert.Equal("Tofu", window.ProductName_.Text)
+                       Assert.Equal("$23.25", window.UnitPrice_txt.Text)
                        Assert.Equal("", window.SupplierID.Text)
                        Assert.Equal("", window.CategoryID.Text)
                        Assert.False(window.Discontinued.Checked)
                    End Sub)
         Assert.Empty(messages)
         Assert.Equal(False, stub.Sql("SELECT Discontinued FROM Products WHERE ProductName = 'Tofu'"))
+        Assert.Equal(23.25, CDbl(stub.Sql("SELECT UnitPrice FROM Products WHERE ProductName = 'Tofu'")))
+        Assert.Equal(35, CInt(stub.Sql("SELECT UnitsInStock FROM Products WHERE ProductName = 'Tofu'")))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateShowsTheServiceErrorForAProductWithNoName()
+        RunProgram(Sub(menu)
+                       Dim window As Products = OpenProducts(menu)
+                       Click(window.btnAdd)
+                       Click(window.btnUpdate)
+                   End Sub)
+        Assert.Contains("constraints", messages.Single)
+        Assert.Equal(6L, stub.Sql("SELECT COUNT(*) FROM Products"))
     End Sub
 
     <Fact>
