@@ -41,9 +41,11 @@ Public Class RensaraService
         strPath = strPath.Replace("\bin\", "\")
         If System.IO.File.Exists(strPath) Then
             objSReader = New IO.StreamReader(strPath)
-            ' Only the first line of the file is used; any further lines are ignored.
+            ' Only the first line of the file is used; any further lines are ignored. An empty
+            ' file has no first line, and is read as a blank one.
             strURL = objSReader.ReadLine()
             objSReader.Close()
+            If strURL Is Nothing Then strURL = ""
             strURL = strURL.Trim()
             If strURL.Length > 0 Then
                 strValue = strURL.Substring(strURL.Length - 1)
@@ -51,8 +53,8 @@ Public Class RensaraService
                     strURL = strURL & "/"
                 End If
             Else
-                ' A file whose first line is blank after trimming falls back to the same
-                ' default as a missing file.
+                ' A file whose first line is blank after trimming, or that is empty, falls back
+                ' to the same default as a missing file.
                 strURL = "http://localhost/"
             End If
         End If

@@ -26,6 +26,8 @@ Public Class RensaraServiceTests
             Assert.Equal("http://server/rensarawebservice/rensaraservice.asmx", New RensaraService().Url)
             File.WriteAllText(settings, "  " & vbLf & "http://other/")
             Assert.Equal("http://localhost/rensarawebservice/rensaraservice.asmx", New RensaraService().Url)
+            File.WriteAllText(settings, "")
+            Assert.Equal("http://localhost/rensarawebservice/rensaraservice.asmx", New RensaraService().Url)
         Finally
             File.WriteAllText(settings, saved)
         End Try
