@@ -185,8 +185,8 @@ Partial Public Class Products
             lblNavLocation.Text = (iCurrent + 1).ToString & " of  " & Me.BindingContext(objProductsDataSet, "Products").Count.ToString
 
             If iCurrent >= 0 Then
-                ' The three setters each read Rows(iCurrent) from the table, so they rely on the
-                ' binding position and the table's row order agreeing.
+                ' The setters read the row at iCurrent in the table's default view, which, like
+                ' the binding, leaves out deleted rows and keeps the table's order.
                 Call SetTextBoxes(iCurrent)
                 Call SetCheckBoxes(iCurrent)
                 Call SetComboBoxes(iCurrent)
@@ -227,10 +227,10 @@ Partial Public Class Products
     Private Sub SetComboBoxes(ByVal icurrent As Integer)
         Dim itemp As String
 
-        itemp = objProductsDataSet.Tables("Products").Rows(icurrent).Item("CategoryID").ToString
+        itemp = objProductsDataSet.Tables("Products").DefaultView(icurrent).Item("CategoryID").ToString
         Call SetintComboBox(CategoryID, itemp)
 
-        itemp = objProductsDataSet.Tables("Products").Rows(icurrent).Item("SupplierID").ToString
+        itemp = objProductsDataSet.Tables("Products").DefaultView(icurrent).Item("SupplierID").ToString
         Call SetintComboBox(SupplierID, itemp)
 
     End Sub
@@ -256,7 +256,7 @@ Partial Public Class Products
         If Discontinued.Text = "" Then Discontinued.Width = Discontinued.Height
         ' The column's text, such as "True" or "False", is converted to Boolean by Visual Basic's
         ' implicit string conversion.
-        Discontinued.Checked = objProductsDataSet.Tables("Products").Rows(icurrent).Item("Discontinued").ToString
+        Discontinued.Checked = objProductsDataSet.Tables("Products").DefaultView(icurrent).Item("Discontinued").ToString
 
     End Sub
 
@@ -380,10 +380,8 @@ Partial Public Class Products
         If Not ChangedRows Is Nothing Then
             'Update the database
             Try
+                ' UpdateDataSource reloads the table from the service, saved rows included.
                 Call UpdateDataSource(ChangedRows)
-
-                'update the local dataset
-                objProductsDataSet.Merge(ChangedRows)
 
                 'Clean up the modified flags in the dataset
                 objProductsDataSet.AcceptChanges()
@@ -397,8 +395,8 @@ Partial Public Class Products
     End Sub
 
     ''' <summary>
-    ''' AddNew appends a blank row and makes it current. The snapshot taken next holds that row and
-    ''' any other pending edits, and all of it is sent to the service at once.
+    ''' Any other pending edits are sent to the service first, which reloads the table. AddNew then
+    ''' appends a blank row and makes it current; Update sends it.
     ''' </summary>
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
 
@@ -406,13 +404,13 @@ Partial Public Class Products
 
             Me.BindingContext(objProductsDataSet, "Products").EndCurrentEdit()
 
-            ' Add the new row.
-            Me.BindingContext(objProductsDataSet, "Products").AddNew()
-
             Dim ChangedRows As New Global.northwind.northwind.ProductsDataSet
 
             ChangedRows = objProductsDataSet.GetChanges
             AddDataSource(ChangedRows)
+
+            ' Add the new row.
+            Me.BindingContext(objProductsDataSet, "Products").AddNew()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)

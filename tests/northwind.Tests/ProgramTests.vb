@@ -105,6 +105,7 @@ Public Class ProgramTests
                        Click(window.btnNavNext)
                        Assert.Equal("6 of  6", window.lblNavLocation.Text)
                        Assert.Equal("Grandma's Boysenberry Spread", window.ProductName_.Text)
+                       Assert.Equal("$25.00", window.UnitPrice_txt.Text)
                        Assert.Equal("3|Grandma Kelly's Homestead", window.SupplierID.Text)
                        Assert.Equal("2|Condiments", window.CategoryID.Text)
                        Click(window.btnNavPrev)
