@@ -185,8 +185,8 @@ Partial Public Class Products
             lblNavLocation.Text = (iCurrent + 1).ToString & " of  " & Me.BindingContext(objProductsDataSet, "Products").Count.ToString
 
             If iCurrent >= 0 Then
-                ' The setters read the row at iCurrent in the table's default view, which, like
-                ' the binding, leaves out deleted rows and keeps the table's order.
+                ' SetCheckBoxes and SetComboBoxes read the row at iCurrent in the table's default
+                ' view, which, like the binding, leaves out deleted rows and keeps the table's order.
                 Call SetTextBoxes(iCurrent)
                 Call SetCheckBoxes(iCurrent)
                 Call SetComboBoxes(iCurrent)

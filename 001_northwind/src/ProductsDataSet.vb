@@ -2,8 +2,8 @@ Namespace northwind
 
     ''' <summary>
     ''' Typed DataSet behind the Products window: one table, Products, with Northwind's Products
-    ''' columns. ProductID is the key and numbers new rows on from the highest ID loaded, as the
-    ''' database will; Discontinued is False until set.
+    ''' columns. ProductID is the key and numbers new rows on from the highest ID loaded;
+    ''' Discontinued is False until set.
     ''' </summary>
     Public Class ProductsDataSet
         Inherits DataSet
@@ -26,13 +26,6 @@ Namespace northwind
             table.PrimaryKey = New DataColumn() {productID}
             Tables.Add(table)
         End Sub
-
-        ''' <summary>
-        ''' The base GetChanges, typed: its copy is made through Clone, which builds this class.
-        ''' </summary>
-        Public Shadows Function GetChanges() As ProductsDataSet
-            Return CType(MyBase.GetChanges(), ProductsDataSet)
-        End Function
 
     End Class
 
