@@ -1,6 +1,6 @@
 Imports System.Math
 Imports System.IO
-Imports psem = northwind.rensara
+Imports rensara = northwind.rensara
 Module northwind_
 
 
@@ -19,7 +19,7 @@ Module northwind_
     ''' One shared service proxy for the whole program; Main sets its credentials before any form
     ''' runs, so every later call made through it carries them.
     ''' </summary>
-    Public svc As psem.RensaraService = New psem.RensaraService
+    Public svc As rensara.RensaraService = New rensara.RensaraService
 
     Sub Main()
         ' Credentials are set before Application.Run so that the first service request made by any

@@ -28,7 +28,7 @@ Public Class RensaraService
     Public Sub New()
         MyBase.New
         
-        Dim strValue As String
+        Dim strLastChar As String
         ' Default base address, kept when the settings file does not exist.
         Dim strURL As String = "http://localhost/"
         Dim strPath As String
@@ -48,8 +48,8 @@ Public Class RensaraService
             If strURL Is Nothing Then strURL = ""
             strURL = strURL.Trim()
             If strURL.Length > 0 Then
-                strValue = strURL.Substring(strURL.Length - 1)
-                If strValue <> "/" Then
+                strLastChar = strURL.Substring(strURL.Length - 1)
+                If strLastChar <> "/" Then
                     strURL = strURL & "/"
                 End If
             Else

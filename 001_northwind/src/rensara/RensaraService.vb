@@ -15,7 +15,7 @@ Namespace rensara
             MyBase.New
             Dim urlSetting As String = "http://localhost/"
             Dim path As String = System.AppDomain.CurrentDomain.BaseDirectory + "northwind.txt"
-            Dim lstrLine As String
+            Dim lastChar As String
             path = path.Replace("\bin\", "\")
             If (System.IO.File.Exists(path) = True) Then
                 Dim objStream As System.IO.StreamReader = New System.IO.StreamReader(path)
@@ -24,8 +24,8 @@ Namespace rensara
                 If urlSetting Is Nothing Then urlSetting = ""
                 urlSetting = urlSetting.Trim
                 If (urlSetting.Length > 0) Then
-                    lstrLine = urlSetting.Substring(urlSetting.Length - 1)
-                    If (lstrLine <> "/") Then
+                    lastChar = urlSetting.Substring(urlSetting.Length - 1)
+                    If (lastChar <> "/") Then
                         urlSetting = (urlSetting + "/")
                     End If
                 Else
