@@ -368,7 +368,7 @@ Partial Public Class Products
     ''' </summary>
     Private Sub UpdateDataSet()
 
-        Dim ChangedRows As New Global.northwind.northwind.ProductsDataSet
+        Dim ChangedRows As Global.northwind.northwind.ProductsDataSet
 
         'ensure that the current record is written before trying to move off of it
         Me.BindingContext(objProductsDataSet, "Products").EndCurrentEdit()
@@ -404,7 +404,7 @@ Partial Public Class Products
 
             Me.BindingContext(objProductsDataSet, "Products").EndCurrentEdit()
 
-            Dim ChangedRows As New Global.northwind.northwind.ProductsDataSet
+            Dim ChangedRows As Global.northwind.northwind.ProductsDataSet
 
             ChangedRows = objProductsDataSet.GetChanges
             AddDataSource(ChangedRows)
@@ -429,7 +429,7 @@ Partial Public Class Products
 
             ' After RemoveAt, the removed row remains in the table in the Deleted state, so
             ' GetChanges still carries it to the service.
-            Dim ChangedRows As New Global.northwind.northwind.ProductsDataSet
+            Dim ChangedRows As Global.northwind.northwind.ProductsDataSet
 
             ChangedRows = objProductsDataSet.GetChanges
             DeleteDataSource(ChangedRows)
@@ -508,12 +508,10 @@ Partial Public Class Products
         Dim ResultStr As String
         Dim sw As New IO.StringWriter
         Dim strsql As String = "Select * From Products"
-        Dim xmlstr As String
 
         Try
             If (Not AddRows Is Nothing) Then
                 AddRows.WriteXml(sw, XmlWriteMode.DiffGram)
-                xmlstr = sw.ToString()
                 ResultStr = svc.UpdateWSData(northwindconnstr, strsql, TableName, sw.ToString)
 
                 If Not ResultStr = "" Then

@@ -133,7 +133,7 @@ Module northwind_
     Public Function getComboCol(ByVal objComboBox As System.Windows.Forms.ComboBox, ByVal ith As Integer) As String
         Dim v() As String, tstr As String
 
-        v = Split(Convert.ToString(objComboBox.Text), "|", 2)
+        v = Split(objComboBox.Text, "|", 2)
         tstr = ""
         If ith > -1 Then tstr = v(ith)
 
