@@ -225,6 +225,7 @@ Public Class ProgramTests
         Assert.Empty(messages)
         Assert.Equal(0L, stub.Sql("SELECT COUNT(*) FROM Products WHERE ProductID = 2"))
     End Sub
+
     <Fact>
     Public Sub DeleteShowsTheServiceErrorAndKeepsTheProduct()
         RunProgram(Sub(menu)
